@@ -337,7 +337,7 @@ Public Class FrmMain
         Dim lpdwReserved As Integer = 0
 
         If IsNTAdmin(dwReserved, lpdwReserved) <> 0 Then
-            gmdp.ShowDialog()
+            PasswordManager.ShowDialog()
         Else
             MsgBox("Vous devez être authentifié en tant que administrateur pour pouvoir démarrer le gestionnaire de mot de passe." & vbCrLf & "Erreur : Le programme n'a pas été éxécuté en tant qu'administrateur !", vbCritical + vbOKOnly, "Permission d'administrateur")
         End If

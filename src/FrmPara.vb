@@ -1,0 +1,3 @@
+Public Class FrmPara
+
+End Class

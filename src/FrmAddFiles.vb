@@ -547,6 +547,8 @@ Public Class FrmAddFiles
     End Sub
     Private Sub AddToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles AddToolStripMenuItem.Click
         treeView1.LabelEdit = True
+        ' Un dossier vide n'a rien à charger : il est déplié tout de suite.
+        If treeView1.SelectedNode.Nodes.Count = 0 Then treeView1.SelectedNode.Expand()
         If treeView1.SelectedNode.IsExpanded Then
             NewFolderName = "Nouveau dossier " + DateTime.Now.ToBinary.ToString
             Dim subNode = treeView1.SelectedNode.Nodes.Add("newDIR", NewFolderName, 1, 1)

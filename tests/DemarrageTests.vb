@@ -5,11 +5,11 @@ Public Class DemarrageTests
 
     <Test>
     Public Sub LeDemarrageOuvreLaFenetrePrincipaleAvecSaBarreEtSaFile()
-        Dim app = Global.Cryptouille.My.MyProject.Application
-        Dim type = GetType(Global.Cryptouille.My.MyApplication)
+        Dim app = Cryptouille.My.MyProject.Application
+        Dim type = GetType(Cryptouille.My.MyApplication)
         type.GetMethod("OnCreateMainForm", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(app, Nothing)
         Dim principale = type.GetProperty("MainForm", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(app)
-        Assert.AreSame(Global.Cryptouille.My.MyProject.Forms.FrmMain, principale)
+        Assert.AreSame(Cryptouille.My.MyProject.Forms.FrmMain, principale)
 
         Dim f = FenetrePrincipale()
         Assert.AreEqual("Cryptouille", f.Text)

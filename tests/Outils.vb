@@ -7,8 +7,8 @@ Imports System.Reflection
 Module Outils
 
     ''' <summary>La fenêtre principale, instance par défaut de FrmMain, affichée.</summary>
-    Function FenetrePrincipale() As Global.Cryptouille.FrmMain
-        Dim f = Global.Cryptouille.My.MyProject.Forms.FrmMain
+    Function FenetrePrincipale() As FrmMain
+        Dim f = Cryptouille.My.MyProject.Forms.FrmMain
         f.Show()
         Return f
     End Function
@@ -56,5 +56,21 @@ Module Outils
     Function Controle(Of T As Control)(f As Form, nom As String) As T
         Return CType(f.Controls.Find(nom, True)(0), T)
     End Function
+
+    ''' <summary>Un assistant d'ajout de fichiers ouvert, une fois les lecteurs chargés dans l'arbre.</summary>
+    Function Assistant() As FrmAddFiles
+        Dim f As New FrmAddFiles
+        f.Show()
+        Dim arbre = Controle(Of TreeView)(f, "treeView1")
+        Attendre(Function() arbre.Nodes.Count > 0 AndAlso arbre.Enabled)
+        Return f
+    End Function
+
+    ''' <summary>Dépose ces fichiers sur la zone de dépôt de l'assistant.</summary>
+    Sub Deposer(f As FrmAddFiles, fichiers As String())
+        Dim donnees As New DataObject(DataFormats.FileDrop, fichiers)
+        Dim depot = GetType(FrmAddFiles).GetMethod("panel2_DragDrop", BindingFlags.Instance Or BindingFlags.NonPublic)
+        depot.Invoke(f, {f, New DragEventArgs(donnees, 0, 0, 0, DragDropEffects.All, DragDropEffects.All)})
+    End Sub
 
 End Module

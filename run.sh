@@ -35,9 +35,9 @@ case "${1:-}" in
   start)
     installer
     [ -f "$SORTIE/Cryptouille.exe" ] || construire || exit 1
-    smtp_demarrer
+    [ "$(id -u)" = 0 ] && smtp_demarrer   # le port 25 et /etc/hosts demandent root
     mono "$SORTIE/Cryptouille.exe"
-    kill "$SMTP_PID" 2>/dev/null ;;
+    [ -n "${SMTP_PID:-}" ] && kill "$SMTP_PID" ;;
   test)
     installer
     construire && dotnet build tests -nologo -v q || exit 1
@@ -45,7 +45,7 @@ case "${1:-}" in
     XVFB_PID=$!
     export DISPLAY=:97 SMTP_MESSAGES=$SMTP/mails
     smtp_demarrer
-    NUNIT="mono $(dotnet nuget locals global-packages --list | cut -d' ' -f2)nunit.consolerunner/3.16.3/tools/nunit3-console.exe --noresult"
+    NUNIT="timeout 1200 mono $(dotnet nuget locals global-packages --list | cut -d' ' -f2)nunit.consolerunner/3.16.3/tools/nunit3-console.exe --noresult"
     $NUNIT tests/bin/Debug/net48/Cryptouille.Tests.dll --where "cat != SansSmtp"
     r=$?
     kill "$SMTP_PID"

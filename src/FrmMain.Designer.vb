@@ -36,6 +36,10 @@ Partial Class FrmMain
         Me.toolStripButton2 = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
         Me.toolStripButton5 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripDropDownButton1 = New System.Windows.Forms.ToolStripDropDownButton()
+        Me.AideToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.InformationSurLeLogicielToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SignalerUnProblèmeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.backgroundWorker1 = New System.ComponentModel.BackgroundWorker()
         Me.imageList1 = New System.Windows.Forms.ImageList(Me.components)
         Me.listView1 = New System.Windows.Forms.ListView()
@@ -62,7 +66,7 @@ Partial Class FrmMain
         '
         Me.toolStrip1.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
         Me.toolStrip1.ImageScalingSize = New System.Drawing.Size(28, 28)
-        Me.toolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.toolStripButton4, Me.toolStripButton3, Me.toolStripSeparator1, Me.ToolStripButton6, Me.toolStripButton1, Me.btnX, Me.btnV, Me.toolStripSeparator2, Me.toolStripButton2, Me.ToolStripSeparator3, Me.toolStripButton5})
+        Me.toolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.toolStripButton4, Me.toolStripButton3, Me.toolStripSeparator1, Me.ToolStripButton6, Me.toolStripButton1, Me.btnX, Me.btnV, Me.toolStripSeparator2, Me.toolStripButton2, Me.ToolStripSeparator3, Me.toolStripButton5, Me.ToolStripDropDownButton1})
         Me.toolStrip1.Location = New System.Drawing.Point(0, 0)
         Me.toolStrip1.Name = "toolStrip1"
         Me.toolStrip1.Size = New System.Drawing.Size(928, 50)
@@ -167,6 +171,33 @@ Partial Class FrmMain
         Me.toolStripButton5.Size = New System.Drawing.Size(70, 47)
         Me.toolStripButton5.Text = "Paramètres"
         Me.toolStripButton5.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        '
+        'ToolStripDropDownButton1
+        '
+        Me.ToolStripDropDownButton1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripDropDownButton1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AideToolStripMenuItem, Me.InformationSurLeLogicielToolStripMenuItem, Me.SignalerUnProblèmeToolStripMenuItem})
+        Me.ToolStripDropDownButton1.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripDropDownButton1.Name = "ToolStripDropDownButton1"
+        Me.ToolStripDropDownButton1.Size = New System.Drawing.Size(29, 47)
+        Me.ToolStripDropDownButton1.Text = "?"
+        '
+        'AideToolStripMenuItem
+        '
+        Me.AideToolStripMenuItem.Name = "AideToolStripMenuItem"
+        Me.AideToolStripMenuItem.Size = New System.Drawing.Size(231, 22)
+        Me.AideToolStripMenuItem.Text = "Aide"
+        '
+        'InformationSurLeLogicielToolStripMenuItem
+        '
+        Me.InformationSurLeLogicielToolStripMenuItem.Name = "InformationSurLeLogicielToolStripMenuItem"
+        Me.InformationSurLeLogicielToolStripMenuItem.Size = New System.Drawing.Size(231, 22)
+        Me.InformationSurLeLogicielToolStripMenuItem.Text = "Information sur le logiciel"
+        '
+        'SignalerUnProblèmeToolStripMenuItem
+        '
+        Me.SignalerUnProblèmeToolStripMenuItem.Name = "SignalerUnProblèmeToolStripMenuItem"
+        Me.SignalerUnProblèmeToolStripMenuItem.Size = New System.Drawing.Size(231, 22)
+        Me.SignalerUnProblèmeToolStripMenuItem.Text = "Signaler un problème"
         '
         'backgroundWorker1
         '
@@ -374,4 +405,8 @@ Partial Class FrmMain
     Friend WithEvents Panel6 As Windows.Forms.Panel
     Friend WithEvents PB2 As Windows.Forms.Panel
     Friend WithEvents EncryDecry As ComponentModel.BackgroundWorker
+    Friend WithEvents ToolStripDropDownButton1 As Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents AideToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InformationSurLeLogicielToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SignalerUnProblèmeToolStripMenuItem As Windows.Forms.ToolStripMenuItem
 End Class

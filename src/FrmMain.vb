@@ -350,5 +350,20 @@ Public Class FrmMain
 
     End Sub
 
+    Private Sub AideToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AideToolStripMenuItem.Click
+        'On ouvre la form Frm_Aide
+        Frm_Aide.ShowDialog()
+    End Sub
+
+    Private Sub InformationSurLeLogicielToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InformationSurLeLogicielToolStripMenuItem.Click
+        'On ouvre la form Frm_Info
+        Frm_Info.ShowDialog()
+    End Sub
+
+    Private Sub SignalerUnProblèmeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SignalerUnProblèmeToolStripMenuItem.Click
+        'On ouvre la form ReportProblemForm
+        ReportProblemForm.ShowDialog()
+    End Sub
+
 
 End Class

@@ -25,6 +25,8 @@ smtp_demarrer() {
       -subj "/CN=smtp.free.fr" -addext "subjectAltName=DNS:smtp.free.fr" 2>/dev/null
     openssl pkcs12 -export -legacy -in "$SMTP/cert.pem" -inkey "$SMTP/key.pem" -out "$SMTP/cert.pfx" -passout pass:
   fi
+  # cert-sync perd le certificat quand il en remplace un de même sujet : l'ancien est retiré d'abord.
+  rm -f "$HOME/.config/.mono/new-certs/Trust/$(openssl x509 -in "$SMTP/cert.pem" -noout -subject_hash).0"
   cert-sync --user "$SMTP/cert.pem" >/dev/null
   mono "$SMTP/bin/SmtpStub.exe" "$SMTP/cert.pfx" "$SMTP/mails" &
   SMTP_PID=$!
@@ -45,7 +47,7 @@ case "${1:-}" in
     XVFB_PID=$!
     export DISPLAY=:97 SMTP_MESSAGES=$SMTP/mails
     smtp_demarrer
-    NUNIT="timeout 1200 mono $(dotnet nuget locals global-packages --list | cut -d' ' -f2)nunit.consolerunner/3.16.3/tools/nunit3-console.exe --noresult"
+    NUNIT="timeout 600 mono $(dotnet nuget locals global-packages --list | cut -d' ' -f2)nunit.consolerunner/3.16.3/tools/nunit3-console.exe --noresult"
     $NUNIT tests/bin/Debug/net48/Cryptouille.Tests.dll --where "cat != SansSmtp"
     r=$?
     kill "$SMTP_PID"

@@ -32,16 +32,15 @@ Module Outils
 
     ''' <summary>
     ''' Ferme la prochaine fenêtre modale dont le titre est donné, avec cette réponse ; la liste
-    ''' rendue reçoit le titre une fois la fenêtre fermée, et action (si donnée) s'exécute avant.
+    ''' rendue reçoit le titre une fois la fenêtre fermée.
     ''' </summary>
-    Function Repondre(titre As String, reponse As DialogResult, Optional action As Action(Of Form) = Nothing) As List(Of String)
+    Function Repondre(titre As String, reponse As DialogResult) As List(Of String)
         Dim vus As New List(Of String)
         Dim minuterie As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler minuterie.Tick, Sub()
                                        For Each f As Form In Application.OpenForms
                                            If f.Modal AndAlso f.Text = titre AndAlso f.Visible Then
                                                minuterie.Stop()
-                                               If action IsNot Nothing Then action(f)
                                                f.DialogResult = reponse
                                                vus.Add(titre)
                                                Exit For

@@ -80,8 +80,10 @@ Public Class FrmAddFiles
     Private Sub ButtonSuiv_Click(sender As Object, e As EventArgs) Handles ButtonSuiv.Click
         If PanelAcceptContrat.Visible = True Then
             ' Starts the destination at the folder of the first file: "C:\Docs\a.txt" becomes
-            ' "C:\Docs", with the file name and its separator removed.
+            ' "C:\Docs", with the file name and its separator removed. A non-writable folder chosen
+            ' before a return to step 1 no longer applies.
             TextBox1.Text = listView1.Items(0).Text.Remove(listView1.Items(0).Text.Length - Path.GetFileName(listView1.Items(0).Text).Length - 1)
+            WrongPath = False
             timer1.Stop()
             timer2.Start()
             Label12.Text = "Étapes : 2/3 > Choix des options"
@@ -155,8 +157,8 @@ Public Class FrmAddFiles
     ''' </summary>
     Private Sub timer2_Tick(sender As Object, e As EventArgs) Handles timer2.Tick
         ' A length of 2 is a bare drive such as "C:", since drive nodes have no trailing
-        ' backslash. A drive root or an empty password keeps "Ajouter" disabled.
-        If TextBox1.Text.Length = 2 Or TextBox2.Text.Length = 0 Then
+        ' backslash. A drive root, an empty password or a non-writable folder keeps "Ajouter" disabled.
+        If TextBox1.Text.Length = 2 Or TextBox2.Text.Length = 0 Or WrongPath Then
             ButtonSuiv.Enabled = False
         Else
             ButtonSuiv.Enabled = True

@@ -122,7 +122,7 @@ Public Class FrmMain
     End Sub
 
     Private Sub ToolStripButton6_Click(sender As Object, e As EventArgs) Handles ToolStripButton6.Click
-        EncryDecry.RunWorkerAsync() 'On éxécute/envoi le BackgroundWorker qui permet de Crypter/Décrypter les fichiers
+        If Not EncryDecry.IsBusy Then EncryDecry.RunWorkerAsync() 'On éxécute/envoi le BackgroundWorker qui permet de Crypter/Décrypter les fichiers, s'il ne tourne pas déjà
 
     End Sub
 
@@ -152,6 +152,9 @@ Public Class FrmMain
             Me.Invoke(Sub() Suppr = listView1.Items(i).SubItems(4).Text)
 
 
+            'On vérifie que le fichier, qui va être traiter, contient bien l'extension ".cry"
+            Direction = If(New System.IO.FileInfo(strFileToEncrypt).Extension = ".cry", CryptoAction.ActionDecrypt, CryptoAction.ActionEncrypt)
+
             'On change l'intitulé et icon de l'item
             'On change aussi le texte dans la barre de statut
             If Direction = CryptoAction.ActionEncrypt Then
@@ -164,16 +167,14 @@ Public Class FrmMain
             Me.Invoke(Sub() listView1.Items(i).ImageIndex = 1)
 
 
-            'On vérifie que le fichier, qui va être traiter, contient bien l'extension ".cry"
-            Direction = If(New System.IO.FileInfo(strFileToEncrypt).Extension = ".cry", CryptoAction.ActionDecrypt, CryptoAction.ActionEncrypt)
-
             Try
 
                 TempsDepart = Now
 
                 'On démarre l'encryptage/décryptage
                 fsInput = New FileStream(strFileToEncrypt, FileMode.Open, FileAccess.Read)
-                fsOutput = New FileStream(strOutputEncrypt, FileMode.OpenOrCreate, FileAccess.Write)
+                'Le résultat est écrit dans un fichier ".tmp", qui ne remplace la destination qu'une fois le traitement réussi
+                fsOutput = New FileStream(strOutputEncrypt & ".tmp", FileMode.OpenOrCreate, FileAccess.Write)
                 fsOutput.SetLength(0)
 
                 Dim bytBuffer(4096) As Byte
@@ -254,6 +255,7 @@ Public Class FrmMain
                 csCryptoStream.Close()
                 fsInput.Close()
                 fsOutput.Close()
+                My.Computer.FileSystem.MoveFile(strOutputEncrypt & ".tmp", strOutputEncrypt, True)
 
                 'Si l'utilisateur a voulu supprimer le fichier de base lors de l'ajout, on le supprime
                 If Suppr = "Oui" Then
@@ -289,12 +291,12 @@ Public Class FrmMain
                 If fsInput IsNot Nothing Then fsInput.Close()
                 If fsOutput IsNot Nothing Then fsOutput.Close()
                 If Direction = CryptoAction.ActionDecrypt Then
-                    Dim ToDelete As New System.IO.FileInfo(strOutputEncrypt)
+                    Dim ToDelete As New System.IO.FileInfo(strOutputEncrypt & ".tmp")
                     ToDelete.Delete()
                     Me.Invoke(Sub() listView1.Items(i).Text = "Le mot de passe est incorrect. " & Err.Description)
                     Me.Invoke(Sub() listView1.Items(i).ImageIndex = 3)
                 Else
-                    Dim ToDelete As New System.IO.FileInfo(strOutputEncrypt)
+                    Dim ToDelete As New System.IO.FileInfo(strOutputEncrypt & ".tmp")
                     ToDelete.Delete()
                     Me.Invoke(Sub() listView1.Items(i).Text = "Le fichier ne peut pas être traité. " & Err.Description)
                     Me.Invoke(Sub() listView1.Items(i).ImageIndex = 3)

@@ -3,7 +3,7 @@ Imports System.Text
 
 Public Class PasswordManager
 
-    Public Sub SauvegarderLesDonnées(Liste As ListView, Fichier As String)
+    Public Function SauvegarderLesDonnées(Liste As ListView, Fichier As String) As Boolean
         Dim SeparatorItem As String = "(*1*)"
         Dim SeparatorDetail As String = "(*2*)"
 
@@ -21,20 +21,21 @@ Public Class PasswordManager
         Try
             File.WriteAllText(Fichier, InfoToWrite.ToString())
             MessageBox.Show("Informations sauvegardées !", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Return True
         Catch ex As Exception
             MessageBox.Show("Une erreur lors de l'enregistrement s'est produite !" & vbCrLf & ex.Message, "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return False
         End Try
-    End Sub
+    End Function
 
     Public Sub RechargerLesDonnées(Liste As ListView, Fichier As String)
-        Liste.Items.Clear()
-
         Dim SeparatorItem As String = "(*1*)"
         Dim SeparatorDetail As String = "(*2*)"
 
         Try
             If File.Exists(Fichier) Then
                 Dim FileContent As String = File.ReadAllText(Fichier)
+                Liste.Items.Clear() 'Le tableau n'est vidé qu'une fois le fichier lu
 
                 Dim ItemsArray() As String = FileContent.Split(New String() {SeparatorItem}, StringSplitOptions.RemoveEmptyEntries)
 
@@ -77,9 +78,10 @@ Public Class PasswordManager
         Using SaveFileDialog As New SaveFileDialog()
             SaveFileDialog.Filter = "Fichier texte|*.txt"
             If SaveFileDialog.ShowDialog() = DialogResult.OK Then
-                SauvegarderLesDonnées(ListView1, SaveFileDialog.FileName)
-                Button2.Visible = False
-                Button3.Visible = True
+                If SauvegarderLesDonnées(ListView1, SaveFileDialog.FileName) Then
+                    Button2.Visible = False
+                    Button3.Visible = True
+                End If
             End If
         End Using
     End Sub
@@ -101,6 +103,9 @@ Public Class PasswordManager
         If ListView1.SelectedItems.Count > 0 Then
             Dim SelectedItem As ListViewItem = ListView1.SelectedItems(0)
             ListView1.Items.Remove(SelectedItem)
+            'La suppression n'est pas enregistrée : la fermeture demande de nouveau confirmation
+            Button2.Visible = True
+            Button3.Visible = False
         End If
     End Sub
 End Class

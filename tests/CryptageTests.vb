@@ -35,6 +35,7 @@ Public Class CryptageTests
     ''' <summary>Lance « Crypter/Décrypter » et rend le statut de chaque ligne une fois fini.</summary>
     Private Function Crypter() As String()
         Bouton("Crypter/Décrypter").PerformClick()
+        Bouton("Crypter/Décrypter").PerformClick() ' un second clic pendant le traitement ne relance rien
         Assert.IsTrue(Attendre(Function() Not principale.EncryDecry.IsBusy))
         Return principale.listView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
     End Function
@@ -77,6 +78,12 @@ Public Class CryptageTests
         StringAssert.StartsWith("Le mot de passe est incorrect.", Crypter()(0))
         Assert.IsFalse(File.Exists(a))
         Assert.IsTrue(File.Exists(cry))
+
+        ' Un fichier déjà présent à la destination n'est pas perdu.
+        File.WriteAllText(a, "Un texte à garder secret")
+        MettreEnFile({cry}, "faux", True)
+        Crypter()
+        Assert.AreEqual("Un texte à garder secret", File.ReadAllText(a))
     End Sub
 
     <Test>

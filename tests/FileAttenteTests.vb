@@ -86,8 +86,17 @@ Public Class FileAttenteTests
             Assert.IsTrue(Attendre(Function() arbre.Enabled))
             noeud = noeud.Nodes.Cast(Of TreeNode)().Single(Function(n) n.Text = nom)
         Next
+        ' Un dossier que le chargement n'a pas pu lire porte l'icône 2 (root les lit tous) :
+        ' « Ajouter » y reste désactivé malgré le mot de passe.
+        f.TextBox2.Text = "secret"
+        noeud.Parent.ImageIndex = 2
+        arbre.SelectedNode = noeud.Parent
+        Dim fin = DateTime.Now.AddMilliseconds(300)
+        Attendre(Function() DateTime.Now > fin)
+        Assert.IsFalse(f.ButtonSuiv.Enabled)
         arbre.SelectedNode = noeud
         Assert.AreEqual(dossier.Replace("/", "\"), f.TextBox1.Text)
+        Assert.IsTrue(Attendre(Function() f.ButtonSuiv.Enabled))
 
         ' Dans un dossier pas encore chargé, puis dans un dossier vide.
         Dim photos = Creer(f, noeud, "Photos")

@@ -61,7 +61,7 @@ Partial Class FrmAddFiles
         Me.ButtonSuiv = New System.Windows.Forms.Button()
         Me.Label12 = New System.Windows.Forms.Label()
         Me.Label11 = New System.Windows.Forms.Label()
-        Me.PanelAcceptContrat = New System.Windows.Forms.Panel()
+        Me.PanelAjoutFichiers = New System.Windows.Forms.Panel()
         Me.panel2 = New System.Windows.Forms.Panel()
         Me.pictureBox6 = New System.Windows.Forms.PictureBox()
         Me.pictureBox5 = New System.Windows.Forms.PictureBox()
@@ -93,7 +93,7 @@ Partial Class FrmAddFiles
         CType(Me.PictureBox8, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.contextMenuStrip1.SuspendLayout()
         Me.Panel1.SuspendLayout()
-        Me.PanelAcceptContrat.SuspendLayout()
+        Me.PanelAjoutFichiers.SuspendLayout()
         Me.panel2.SuspendLayout()
         CType(Me.pictureBox6, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.pictureBox5, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -491,15 +491,15 @@ Partial Class FrmAddFiles
         Me.Label11.TabIndex = 61
         Me.Label11.Text = "Assistant d'ajout de fichier à la liste d'encrypatge" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Cryptouille"
         '
-        'PanelAcceptContrat
+        'PanelAjoutFichiers
         '
-        Me.PanelAcceptContrat.Controls.Add(Me.panel2)
-        Me.PanelAcceptContrat.Controls.Add(Me.listView1)
-        Me.PanelAcceptContrat.Controls.Add(Me.Label3)
-        Me.PanelAcceptContrat.Location = New System.Drawing.Point(12, 74)
-        Me.PanelAcceptContrat.Name = "PanelAcceptContrat"
-        Me.PanelAcceptContrat.Size = New System.Drawing.Size(552, 291)
-        Me.PanelAcceptContrat.TabIndex = 65
+        Me.PanelAjoutFichiers.Controls.Add(Me.panel2)
+        Me.PanelAjoutFichiers.Controls.Add(Me.listView1)
+        Me.PanelAjoutFichiers.Controls.Add(Me.Label3)
+        Me.PanelAjoutFichiers.Location = New System.Drawing.Point(12, 74)
+        Me.PanelAjoutFichiers.Name = "PanelAjoutFichiers"
+        Me.PanelAjoutFichiers.Size = New System.Drawing.Size(552, 291)
+        Me.PanelAjoutFichiers.TabIndex = 65
         '
         'panel2
         '
@@ -684,7 +684,7 @@ Partial Class FrmAddFiles
         Me.Controls.Add(Me.Label12)
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.Label11)
-        Me.Controls.Add(Me.PanelAcceptContrat)
+        Me.Controls.Add(Me.PanelAjoutFichiers)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "FrmAddFiles"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -703,8 +703,8 @@ Partial Class FrmAddFiles
         CType(Me.PictureBox8, System.ComponentModel.ISupportInitialize).EndInit()
         Me.contextMenuStrip1.ResumeLayout(False)
         Me.Panel1.ResumeLayout(False)
-        Me.PanelAcceptContrat.ResumeLayout(False)
-        Me.PanelAcceptContrat.PerformLayout()
+        Me.PanelAjoutFichiers.ResumeLayout(False)
+        Me.PanelAjoutFichiers.PerformLayout()
         Me.panel2.ResumeLayout(False)
         Me.panel2.PerformLayout()
         CType(Me.pictureBox6, System.ComponentModel.ISupportInitialize).EndInit()
@@ -734,7 +734,7 @@ Partial Class FrmAddFiles
     Friend WithEvents Label12 As Label
     Friend WithEvents PictureBox1 As PictureBox
     Friend WithEvents Label11 As Label
-    Friend WithEvents PanelAcceptContrat As Panel
+    Friend WithEvents PanelAjoutFichiers As Panel
     Private WithEvents panel2 As Panel
     Private WithEvents pictureBox6 As PictureBox
     Private WithEvents pictureBox5 As PictureBox

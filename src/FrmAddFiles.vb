@@ -78,7 +78,7 @@ Public Class FrmAddFiles
     End Sub
 
     Private Sub ButtonSuiv_Click(sender As Object, e As EventArgs) Handles ButtonSuiv.Click
-        If PanelAcceptContrat.Visible = True Then
+        If PanelAjoutFichiers.Visible = True Then
             ' Starts the destination at the folder of the first file: "C:\Docs\a.txt" becomes
             ' "C:\Docs", with the file name and its separator removed. A non-writable folder chosen
             ' before a return to step 1 no longer applies.
@@ -88,7 +88,7 @@ Public Class FrmAddFiles
             timer2.Start()
             Label12.Text = "Étapes : 2/3 > Choix des options"
             panel3.Visible = True
-            PanelAcceptContrat.Visible = False
+            PanelAjoutFichiers.Visible = False
             ButtonPrec.Enabled = True
             ButtonSuiv.Enabled = True
             ButtonSuiv.Text = "Ajouter"
@@ -135,7 +135,7 @@ Public Class FrmAddFiles
             timer1.Start()
             timer2.Stop()
             Label12.Text = "Étapes : 1/3 > Ajout du/des fichier(s)"
-            PanelAcceptContrat.Visible = True
+            PanelAjoutFichiers.Visible = True
             panel3.Visible = False
             ButtonPrec.Enabled = False
             ButtonSuiv.Text = "Suivant >"
@@ -303,7 +303,7 @@ Public Class FrmAddFiles
     ''' From 0 to 28 takes 14 ticks. The final 1 px step up moves it from 213 to 184, its designer
     ''' position.
     ''' </summary>
-    Private Sub TimerShowNotf_Tick(sender As Object, e As EventArgs) Handles TimerShowNotif.Tick
+    Private Sub TimerShowNotif_Tick(sender As Object, e As EventArgs) Handles TimerShowNotif.Tick
         If PanelChargForder.Height < 28 Then
             PanelChargForder.Height = PanelChargForder.Height + 2
             PanelChargForder.Location = New Point(PanelChargForder.Location.X, PanelChargForder.Location.Y - 2)
@@ -315,7 +315,7 @@ Public Class FrmAddFiles
     End Sub
 
     ''' <summary>
-    ''' This reverses TimerShowNotf_Tick: 14 ticks down to height 0, then 1 px, ending at 213.
+    ''' This reverses TimerShowNotif_Tick: 14 ticks down to height 0, then 1 px, ending at 213.
     ''' </summary>
     Private Sub TimerHideNotif_Tick(sender As Object, e As EventArgs) Handles TimerHideNotif.Tick
         If PanelChargForder.Height > 0 Then
@@ -353,7 +353,7 @@ Public Class FrmAddFiles
     ' je vous conseille de le sélectionner pour savoir
     ' quel noeud vous avez pointé. Mais ce n'est pas forcément un point obligatoire.
 
-    Private Sub ContextMenuStrip1_Opening(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip2.Opening
+    Private Sub ContextMenuStrip2_Opening(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip2.Opening
         Try
             If treeView1.SelectedNode.FullPath.Length = 0 Then
 

@@ -211,7 +211,7 @@ Public Class FrmMain
                     'On réalise la barre de statut
 
                     Dim strTotalTaille As String = ""
-                    Dim strLTraita As String = ""
+                    Dim strTailleTraitee As String = ""
 
                     Dim DblTailleFichier As Double = lngFileLength / 1000000000 'On change le lngFileLength, qui est en octets, en Go
                     Dim DblTailleTraite As Double = lngBytesProcessed / 1000000000 'On change le lngBytesProcessed, qui est en octets, en Go
@@ -230,23 +230,23 @@ Public Class FrmMain
                     End If
 
                     If DblTailleTraite = 0 Or DblTailleTraite = 0 Then
-                        strLTraita = "0 Mo"
+                        strTailleTraitee = "0 Mo"
                     ElseIf DblTailleTraite < 1 Then 'On change le DblTailleTraite en Mo ou Ko
                         DblTailleTraite = DblTailleTraite * 1000
-                        strLTraita = DblTailleTraite.ToString("N2") & " Mo"
+                        strTailleTraitee = DblTailleTraite.ToString("N2") & " Mo"
                         If DblTailleTraite < 1 Then
                             DblTailleTraite = DblTailleTraite * 1000
-                            strLTraita = DblTailleTraite.ToString("N0") & " Ko"
+                            strTailleTraitee = DblTailleTraite.ToString("N0") & " Ko"
                         End If
                     Else
-                        strLTraita = DblTailleTraite.ToString("N2") & " Go"
+                        strTailleTraitee = DblTailleTraite.ToString("N2") & " Go"
                     End If
 
                     'On met à jour la barre de statue sur la fom principal
                     If Direction = CryptoAction.ActionEncrypt Then
-                        Me.Invoke(Sub() LabelDezStat.Text = "Encryptage (" & strLTraita & " sur " & strTotalTaille & ") ...")
+                        Me.Invoke(Sub() LabelDezStat.Text = "Encryptage (" & strTailleTraitee & " sur " & strTotalTaille & ") ...")
                     Else
-                        Me.Invoke(Sub() LabelDezStat.Text = "Décrypage (" & strLTraita & " sur " & strTotalTaille & ") ...")
+                        Me.Invoke(Sub() LabelDezStat.Text = "Décrypage (" & strTailleTraitee & " sur " & strTotalTaille & ") ...")
                     End If
 
                 End While

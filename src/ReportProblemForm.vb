@@ -8,7 +8,7 @@ Public Class ReportProblemForm
     ''' <summary>
     ''' An empty title or description is sent as is; nothing checks them first.
     ''' </summary>
-    Private Sub e_Click(sender As Object, e As EventArgs) Handles SendButton.Click
+    Private Sub SendButton_Click(sender As Object, e As EventArgs) Handles SendButton.Click
         Try
             Dim m As New MailMessage
             Dim smtp As New SmtpClient("smtp.free.fr")

@@ -60,7 +60,7 @@ Public Class FileAttenteTests
         Attendre(Function() f.ButtonSuiv.Enabled)
         f.ButtonSuiv.PerformClick()
         Controle(Of Button)(f, "ButtonPrec").PerformClick()
-        Assert.IsTrue(f.PanelAcceptContrat.Visible)
+        Assert.IsTrue(f.PanelAjoutFichiers.Visible)
         Assert.AreEqual("Suivant >", f.ButtonSuiv.Text)
 
         f.ButtonSuiv.PerformClick()

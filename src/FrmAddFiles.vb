@@ -56,7 +56,7 @@ Public Class FrmAddFiles
                     listViewItem.Font = New Font(New FontFamily("Segoe UI"), 9)
                     listView1.Items.Add(listViewItem)
                 Else
-                    For i = 0 To listView1.Items.Count - 0
+                    For i = 0 To listView1.Items.Count - 1
                         If item = listView1.Items(i).Text Then
                             i = listView1.Items.Count
                         Else
@@ -336,7 +336,7 @@ Public Class FrmAddFiles
             ' A cancelled edit gives Nothing, which VB's = treats as equal to "", so the folder is
             ' created under its default name.
             If e.Label = "" Then
-                Directory.CreateDirectory(e.Node.FullPath.ToString())
+                Directory.CreateDirectory(e.Node.FullPath)
             Else
                 ' FullPath ends with the default name, so removing that name and its separator
                 ' leaves the parent. For example, "C:\Data\Nouveau dossier 123" renamed "Photos"
@@ -488,7 +488,7 @@ Public Class FrmAddFiles
     End Sub
 
     Private Sub TreeView1_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles treeView1.AfterSelect
-        TextBox1.Text = treeView1.SelectedNode.FullPath.ToString
+        TextBox1.Text = treeView1.SelectedNode.FullPath
         If e.Node.ImageIndex = 2 Then
             WrongPath = True
             ButtonSuiv.Enabled = False

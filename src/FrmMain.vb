@@ -141,8 +141,6 @@ Public Class FrmMain
             Dim strKey As String = ""
             Dim Suppr As String = ""
 
-            Dim strFileEncAdDuEx As String = ""
-
             'On lance l'encryption/de l'encryption
             'On recupère, avec Me.Invoke, le contenu dans la listView1
 
@@ -216,7 +214,7 @@ Public Class FrmMain
                     Dim DblTailleFichier As Double = lngFileLength / 1000000000 'On change le lngFileLength, qui est en octets, en Go
                     Dim DblTailleTraite As Double = lngBytesProcessed / 1000000000 'On change le lngBytesProcessed, qui est en octets, en Go
 
-                    If DblTailleFichier = 0 Or DblTailleFichier = 0 Then
+                    If DblTailleFichier = 0 Then
                         strTotalTaille = "0 Mo"
                     ElseIf DblTailleFichier < 1 Then 'On change le DblTailleFichier en Mo ou Ko
                         DblTailleFichier = DblTailleFichier * 1000
@@ -229,7 +227,7 @@ Public Class FrmMain
                         strTotalTaille = DblTailleFichier.ToString("N2") & " Go"
                     End If
 
-                    If DblTailleTraite = 0 Or DblTailleTraite = 0 Then
+                    If DblTailleTraite = 0 Then
                         strTailleTraitee = "0 Mo"
                     ElseIf DblTailleTraite < 1 Then 'On change le DblTailleTraite en Mo ou Ko
                         DblTailleTraite = DblTailleTraite * 1000

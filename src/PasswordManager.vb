@@ -8,7 +8,6 @@ Public Class PasswordManager
         Dim SeparatorDetail As String = "(*2*)"
 
         Dim InfoToWrite As New StringBuilder()
-        Dim ListLenght As Integer = Liste.Items.Count()
 
         For Each Item As ListViewItem In Liste.Items
             For i As Integer = 0 To Liste.Columns.Count - 1

@@ -30,7 +30,6 @@ Public Class ReportProblemForm
             End If
 
             '' #Envoi du message
-            smtp.Port = smtp.Port.ToString
             smtp.Credentials = New System.Net.NetworkCredential("taltatia.contact@free.fr", "YOUR_SMTP_PASSWORD")
             smtp.EnableSsl = True 'On active le SSL
             smtp.Send(m) '#On envoie le message

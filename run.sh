@@ -43,11 +43,11 @@ case "${1:-}" in
   test)
     installer
     construire && dotnet build tests -nologo -v q || exit 1
-    Xvfb :97 -screen 0 1280x800x24 >/dev/null 2>&1 &
+    Xvfb :97 -noreset -screen 0 1280x800x24 >/dev/null 2>&1 &
     XVFB_PID=$!
     export DISPLAY=:97 SMTP_MESSAGES=$SMTP/mails
     smtp_demarrer
-    NUNIT="timeout 600 mono $(dotnet nuget locals global-packages --list | cut -d' ' -f2)nunit.consolerunner/3.16.3/tools/nunit3-console.exe --noresult"
+    NUNIT="timeout 600 mono $(dotnet nuget locals global-packages --list | cut -d' ' -f2)nunit.consolerunner/3.16.3/tools/nunit3-console.exe --noresult --inprocess"
     $NUNIT tests/bin/Debug/net48/Cryptouille.Tests.dll --where "cat != SansSmtp"
     r=$?
     kill "$SMTP_PID"
